@@ -265,8 +265,8 @@ Public Class frmMain
         For intTrackpointCounter = 1 To ltLap.Trackpoints.Count - 2
             decCalculatedTrackpointSpeed = (CDec(ltLap.Trackpoints(intTrackpointCounter + 1).DistanceMeters) - _
                         CDec(ltLap.Trackpoints(intTrackpointCounter).DistanceMeters)) / _
-                        DateDiff(DateInterval.Second, ltLap.Trackpoints(intTrackpointCounter).Time, _
-                                 ltLap.Trackpoints(intTrackpointCounter + 1).Time)
+                        DateDiff(DateInterval.Second, CDate(ltLap.Trackpoints(intTrackpointCounter).Time), _
+                                 CDate(ltLap.Trackpoints(intTrackpointCounter + 1).Time))
 
 
             If decCalculatedTrackpointSpeed > decMaxSpeed Then

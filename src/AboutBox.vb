@@ -1,0 +1,20 @@
+Public Class AboutBox
+
+    '*********************************
+    ' Show the program's title and version
+    '*********************************
+    Private Sub AboutBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Me.Text = "About " & My.Application.Info.Title
+        lblTitle.Text = My.Application.Info.Title
+        lblVersion.Text = "Version " & My.Application.Info.Version.ToString
+
+    End Sub
+
+    '*********************************
+    ' Close the About box
+    '*********************************
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Me.Close()
+    End Sub
+End Class
