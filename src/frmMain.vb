@@ -120,7 +120,7 @@ Public Class frmMain
 
         ' The folder is enumerated a second time because the first pass has just renamed the
         ' files.
-        For Each strDirectoryFile In Directory.EnumerateFiles(m_strInputFolderName, "*.dat", SearchOption.TopDirectoryOnly)
+        For Each strDirectoryFile In Directory.EnumerateFiles(m_strInputFolderName, "*.dat", SearchOption.TopDirectoryOnly).OrderBy(Function(strFile) strFile)
             FixTrackXMLTag(strDirectoryFile)
             WriteLap(strDirectoryFile)
         Next
@@ -397,6 +397,7 @@ Public Class frmMain
         ' Exiting saves both profiles first, and each save shows its own message box.
         btnSaveUserProfile.PerformClick()
         btnSaveUnitProfile.PerformClick()
+        My.Settings.Save()
         End
     End Sub
 
