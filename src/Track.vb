@@ -22,7 +22,7 @@ Public Class Track
     Private Sub ParseXML(ByVal x As XmlNode)
 
         'Trackpoints
-        Dim tpList As XmlNodeList = x.SelectNodes("//Track/Trackpoint")
+        Dim tpList As XmlNodeList = x.SelectNodes("descendant-or-self::Track/Trackpoint")
         If Not tpList Is Nothing Then
             For Each tp As XmlNode In tpList
                 If Not tp Is Nothing Then

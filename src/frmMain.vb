@@ -260,13 +260,16 @@ Public Class frmMain
         decMaxSpeed = 0
         decCalculatedTrackpointSpeed = 0
 
-        ' Speed is taken between trackpoint i and i+1, starting at index 1. Two trackpoints with
-        ' the same whole-second time make the divisor zero, and Decimal division by zero throws.
-        For intTrackpointCounter = 1 To ltLap.Trackpoints.Count - 2
-            decCalculatedTrackpointSpeed = (CDec(ltLap.Trackpoints(intTrackpointCounter + 1).DistanceMeters) - _
-                        CDec(ltLap.Trackpoints(intTrackpointCounter).DistanceMeters)) / _
-                        DateDiff(DateInterval.Second, CDate(ltLap.Trackpoints(intTrackpointCounter).Time), _
-                                 CDate(ltLap.Trackpoints(intTrackpointCounter + 1).Time))
+        ' Speed is taken between trackpoint i and i+1, starting at the first. Two trackpoints with
+        ' the same whole-second time give no speed, so that pair is passed over.
+        For intTrackpointCounter = 0 To ltLap.Trackpoints.Count - 2
+            If DateDiff(DateInterval.Second, CDate(ltLap.Trackpoints(intTrackpointCounter).Time), _
+                        CDate(ltLap.Trackpoints(intTrackpointCounter + 1).Time)) <> 0 Then
+                decCalculatedTrackpointSpeed = (CDec(ltLap.Trackpoints(intTrackpointCounter + 1).DistanceMeters) - _
+                            CDec(ltLap.Trackpoints(intTrackpointCounter).DistanceMeters)) / _
+                            DateDiff(DateInterval.Second, CDate(ltLap.Trackpoints(intTrackpointCounter).Time), _
+                                     CDate(ltLap.Trackpoints(intTrackpointCounter + 1).Time))
+            End If
 
 
             If decCalculatedTrackpointSpeed > decMaxSpeed Then
@@ -276,22 +279,21 @@ Public Class frmMain
 
         WriteToFile("<MaximumSpeed>" & decMaxSpeed & "</MaximumSpeed>")
 
-        ' An Int16 count throws OverflowException past 32767 trackpoints with a heart rate. The
-        ' cadence count has the same limit.
-        Dim srtBPMCount As Int16
+        Dim intBPMCount As Integer
         Dim lngCalories As Long
+        Dim dblCaloriesPerMinute As Double
         Dim lngAvgBPM As Long
         Dim lngMaxBPM As Long
         Dim lngMetKG As Long
 
-        srtBPMCount = 0
+        intBPMCount = 0
         lngCalories = 0
         lngAvgBPM = 0
         lngMaxBPM = 0
         ' get avg and max bpm
         For Each objTrackpoint As Trackpoint In ltLap.Trackpoints
             If Not IsNothing(objTrackpoint.HeartRateBpm) Then
-                srtBPMCount += 1
+                intBPMCount += 1
                 lngAvgBPM += CLng(objTrackpoint.HeartRateBpm)
                 If (CLng(objTrackpoint.HeartRateBpm) > lngMaxBPM) Then
                     lngMaxBPM = CLng(objTrackpoint.HeartRateBpm)
@@ -299,10 +301,10 @@ Public Class frmMain
             End If
         Next
 
-        If srtBPMCount <> 0 Then
-            ' Long divided by Int16 gives a Double, which is rounded back to a Long. Readings of
+        If intBPMCount <> 0 Then
+            ' Long divided by Integer gives a Double, which is rounded back to a Long. Readings of
             ' 120, 121 and 123 give 364 / 3 = 121.33, stored as 121.
-            lngAvgBPM = lngAvgBPM / srtBPMCount
+            lngAvgBPM = lngAvgBPM / intBPMCount
         End If
         lngMetKG = 0
 
@@ -315,19 +317,19 @@ Public Class frmMain
             ' second set of coefficients.
             If txtSex.Text.ToLower = "male" Then
                 ' The bracket is energy per minute in kilojoules, and dividing by 4.184 turns it
-                ' into kilocalories. Assigning to a Long rounds this per-minute value before it is
-                ' scaled by time. For example, male, 140 bpm, 82 kg, age 40: 57.5987 / 4.184 =
-                ' 13.77, stored as 14, and a 1800 s lap gives 14 * 30 = 420.
-                lngCalories = (((-55.0969 + (0.6309 * lngAvgBPM) + (0.1988 * lngMetKG) + _
+                ' into kilocalories. This per-minute value keeps its fraction until it is scaled
+                ' by time. For example, male, 140 bpm, 82 kg, age 40: 57.5987 / 4.184 = 13.77, and
+                ' a 1800 s lap gives 13.77 * 30 = 413.
+                dblCaloriesPerMinute = (((-55.0969 + (0.6309 * lngAvgBPM) + (0.1988 * lngMetKG) + _
                                         (0.2017 * CInt(txtAge.Text))) / 4.184))
             Else
-                lngCalories = (((-20.4022 + (0.4472 * lngAvgBPM) + (0.1263 * lngMetKG) + _
+                dblCaloriesPerMinute = (((-20.4022 + (0.4472 * lngAvgBPM) + (0.1263 * lngMetKG) + _
                                         (0.074 * CInt(txtAge.Text))) / 4.184))
             End If
 
             ' Minutes are a Double here, so a 90 s lap multiplies by 1.5 before the result is
             ' rounded to a Long.
-            lngCalories = lngCalories * (intTotalTime / 60)
+            lngCalories = dblCaloriesPerMinute * (intTotalTime / 60)
             WriteToFile("<Calories>" & lngCalories & "</Calories>")
             WriteToFile("<AverageHeartRateBpm><Value>" & lngAvgBPM & "</Value></AverageHeartRateBpm>")
             WriteToFile("<MaximumHeartRateBpm><Value>" & lngMaxBPM & "</Value></MaximumHeartRateBpm>")
@@ -342,14 +344,14 @@ Public Class frmMain
 
                 ' use lngAvgBPM, lngMetKG, within this if statement
                 If txtSex.Text.ToLower = "male" Then
-                    lngCalories = (((-55.0969 + (0.6309 * lngAvgBPM) + (0.1988 * lngMetKG) + _
+                    dblCaloriesPerMinute = (((-55.0969 + (0.6309 * lngAvgBPM) + (0.1988 * lngMetKG) + _
                                             (0.2017 * CInt(txtAge.Text))) / 4.184))
                 Else
-                    lngCalories = (((-20.4022 + (0.4472 * lngAvgBPM) + (0.1263 * lngMetKG) + _
+                    dblCaloriesPerMinute = (((-20.4022 + (0.4472 * lngAvgBPM) + (0.1263 * lngMetKG) + _
                                             (0.074 * CInt(txtAge.Text))) / 4.184))
                 End If
 
-                lngCalories = lngCalories * (intTotalTime / 60)
+                lngCalories = dblCaloriesPerMinute * (intTotalTime / 60)
                 WriteToFile("<Calories>" & lngCalories & "</Calories>")
                 WriteToFile("<AverageHeartRateBpm><Value>" & lngAvgBPM & "</Value></AverageHeartRateBpm>")
                 WriteToFile("<MaximumHeartRateBpm><Value>" & lngMaxBPM & "</Value></MaximumHeartRateBpm>")
@@ -362,18 +364,18 @@ Public Class frmMain
             End If
         End If
 
-        Dim srtCadenceCount As Int16
+        Dim intCadenceCount As Integer
         Dim lngCadence As Long
-        srtCadenceCount = 0
+        intCadenceCount = 0
         lngCadence = 0
         For Each objTrackpoint As Trackpoint In ltLap.Trackpoints
             If Not IsNothing(objTrackpoint.Cadence) Then
-                srtCadenceCount += 1
+                intCadenceCount += 1
                 lngCadence += CLng(objTrackpoint.Cadence)
             End If
         Next
-        If srtCadenceCount <> 0 Then
-            lngCadence = lngCadence / srtCadenceCount
+        If intCadenceCount <> 0 Then
+            lngCadence = lngCadence / intCadenceCount
         End If
         ' Cadence is written as 0 when no trackpoint carries one.
         WriteToFile("<Cadence>" & lngCadence & "</Cadence>")

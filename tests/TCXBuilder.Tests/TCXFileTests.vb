@@ -54,9 +54,18 @@ Public Class TCXFileTests
             Assert.Null(Lap(docTCX, 0, "t:Track[2]"))
             Assert.Equal("2010-05-01T10:02:00Z", Lap(docTCX, 0, "t:Track/t:Trackpoint[4]/t:Time"))
             Assert.Equal({"120", "500", "10", "22", "124", "131", "87", "Distance"}, Summary(docTCX, 0))
-            ' Lap 2: no heart rates, so the profile's average and maximum stand in
-            Assert.Equal({"60", "400", "5", "15", "155", "170", "0", "Distance"}, Summary(docTCX, 1))
+            ' Lap 2: no heart rates, so the profile's average and maximum stand in; its fastest stretch is the first
+            Assert.Equal({"60", "400", "10", "15", "155", "170", "0", "Distance"}, Summary(docTCX, 1))
+            ' Lap 10: its last two points fall in the same second, a pair that gives no speed
+            Assert.Equal("5", Lap(docTCX, 2, "t:MaximumSpeed"))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub EachTrackHoldsOnlyItsOwnTrackpoints()
+        Dim docLap As New XmlDocument
+        docLap.LoadXml("<Lap>" & File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Laps", "Lap1.dat")) & "</Lap>")
+        Assert.Equal({2, 2}, docLap.SelectNodes("//Track").Cast(Of XmlNode).Select(Function(ndTrack) New Track(ndTrack).Trackpoints.Count))
     End Sub
 
     <Fact>
