@@ -257,18 +257,18 @@ Public Class frmMain
 
         Dim decMaxSpeed As Decimal
         Dim decCalculatedTrackpointSpeed As Decimal
+        Dim lngTrackpointSeconds As Long
         decMaxSpeed = 0
         decCalculatedTrackpointSpeed = 0
 
         ' Speed is taken between trackpoint i and i+1, starting at the first. Two trackpoints with
         ' the same whole-second time give no speed, so that pair is passed over.
         For intTrackpointCounter = 0 To ltLap.Trackpoints.Count - 2
-            If DateDiff(DateInterval.Second, CDate(ltLap.Trackpoints(intTrackpointCounter).Time), _
-                        CDate(ltLap.Trackpoints(intTrackpointCounter + 1).Time)) <> 0 Then
+            lngTrackpointSeconds = DateDiff(DateInterval.Second, CDate(ltLap.Trackpoints(intTrackpointCounter).Time), _
+                                            CDate(ltLap.Trackpoints(intTrackpointCounter + 1).Time))
+            If lngTrackpointSeconds <> 0 Then
                 decCalculatedTrackpointSpeed = (CDec(ltLap.Trackpoints(intTrackpointCounter + 1).DistanceMeters) - _
-                            CDec(ltLap.Trackpoints(intTrackpointCounter).DistanceMeters)) / _
-                            DateDiff(DateInterval.Second, CDate(ltLap.Trackpoints(intTrackpointCounter).Time), _
-                                     CDate(ltLap.Trackpoints(intTrackpointCounter + 1).Time))
+                            CDec(ltLap.Trackpoints(intTrackpointCounter).DistanceMeters)) / lngTrackpointSeconds
             End If
 
 
