@@ -6,7 +6,7 @@ Imports System.Environment
 
 Public Class frmMain
 
-    Private m_strCTXOutputFileName As String
+    Private m_strTCXOutputFileName As String
     Private m_strInputFolderName As String
     Private m_intCountofTracksProcessed As Integer
     Private m_strLogFileName As String
@@ -17,12 +17,12 @@ Public Class frmMain
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' These defaults replace the text set in the designer.
-        m_strCTXOutputFileName = GetFolderPath(Environment.SpecialFolder.Desktop) & "\GarminWorkout.tcx"
+        m_strTCXOutputFileName = GetFolderPath(Environment.SpecialFolder.Desktop) & "\GarminWorkout.tcx"
         m_strInputFolderName = GetFolderPath(Environment.SpecialFolder.Desktop)
         m_intCountofTracksProcessed = 0
         m_strLogFileName = GetFolderPath(Environment.SpecialFolder.Desktop) & "\GarminTCXBuilderLog.txt"
         txtFolderInput.Text = m_strInputFolderName
-        txtFileOutput.Text = m_strCTXOutputFileName
+        txtFileOutput.Text = m_strTCXOutputFileName
 
         txtAge.Text = My.Settings.UserAge
         txtWeightLbs.Text = My.Settings.UserWeight
@@ -71,8 +71,8 @@ Public Class frmMain
         m_intCountofTracksProcessed = 0
 
         ' Start a fresh output file
-        If File.Exists(m_strCTXOutputFileName) Then
-            File.Delete(m_strCTXOutputFileName)
+        If File.Exists(m_strTCXOutputFileName) Then
+            File.Delete(m_strTCXOutputFileName)
         End If
 
         WriteToFile("<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "UTF-8" & _
@@ -161,7 +161,7 @@ Public Class frmMain
         ' The schema is fetched from its published address when it is added, so validation needs
         ' network access.
         doc.XmlResolver = Nothing
-        doc.Load(m_strCTXOutputFileName)
+        doc.Load(m_strTCXOutputFileName)
         doc.Schemas.Add("http://www.garmin.com/xmlschemas/TrainingCenterDatabase/v2", _
             "http://www.garmin.com/xmlschemas/TrainingCenterDatabasev2.xsd")
         Dim eventHandler As System.Xml.Schema.ValidationEventHandler = New System.Xml.Schema.ValidationEventHandler(AddressOf ValidationEventHandler)
@@ -185,7 +185,7 @@ Public Class frmMain
             .Title = "Select the destination file"
 
             If .ShowDialog = DialogResult.OK Then
-                m_strCTXOutputFileName = .FileName
+                m_strTCXOutputFileName = .FileName
 
                 txtFileOutput.Text = .FileName.ToString
             End If
@@ -197,7 +197,7 @@ Public Class frmMain
     '*********************************
     Private Sub WriteToFile(ByVal strText As String)
         ' The file is opened and closed for every line. The first call creates it.
-        Dim w As StreamWriter = AppendText(m_strCTXOutputFileName)
+        Dim w As StreamWriter = AppendText(m_strTCXOutputFileName)
         w.WriteLine(strText)
         w.Close()
 
@@ -458,7 +458,7 @@ Public Class frmMain
         'Validate
         Dim doc As XmlDocument = New XmlDocument()
         doc.XmlResolver = Nothing
-        doc.Load(m_strCTXOutputFileName)
+        doc.Load(m_strTCXOutputFileName)
         doc.Schemas.Add("http://www.garmin.com/xmlschemas/TrainingCenterDatabase/v2", _
             "http://www.garmin.com/xmlschemas/TrainingCenterDatabasev2.xsd")
         Dim eventHandler As System.Xml.Schema.ValidationEventHandler = New System.Xml.Schema.ValidationEventHandler(AddressOf ValidationEventHandler)
