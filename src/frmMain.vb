@@ -42,10 +42,10 @@ Public Class frmMain
     Private Sub btnFolderInput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles btnFolderInput.Click
 
-        Dim fdlgNewOutputFile As New FolderBrowserDialog
+        Dim fdlgNewInputFolder As New FolderBrowserDialog
 
 
-        With fdlgNewOutputFile
+        With fdlgNewInputFolder
             .RootFolder = Environment.SpecialFolder.Desktop
             .Description = "Select the source directory"
 
@@ -240,14 +240,14 @@ Public Class frmMain
 
         Dim dateStartTime As Date
         Dim dateEndTime As Date
-        Dim intTotalTime As Long
+        Dim lngTotalTime As Long
         dateStartTime = ltLap.Trackpoints(0).Time
         dateEndTime = ltLap.Trackpoints(ltLap.Trackpoints.Count - 1).Time
         ' Whole seconds between the first and last trackpoint, so fractions of a second are
         ' dropped.
-        intTotalTime = DateDiff(DateInterval.Second, dateStartTime, dateEndTime)
+        lngTotalTime = DateDiff(DateInterval.Second, dateStartTime, dateEndTime)
 
-        WriteToFile("<TotalTimeSeconds>" & intTotalTime.ToString & "</TotalTimeSeconds>")
+        WriteToFile("<TotalTimeSeconds>" & lngTotalTime.ToString & "</TotalTimeSeconds>")
 
         ' DistanceMeters is cumulative, so lap distance is last minus first, for example 3400.5 -
         ' 1200.0 = 2200.5.
@@ -329,7 +329,7 @@ Public Class frmMain
 
             ' Minutes are a Double here, so a 90 s lap multiplies by 1.5 before the result is
             ' rounded to a Long.
-            lngCalories = dblCaloriesPerMinute * (intTotalTime / 60)
+            lngCalories = dblCaloriesPerMinute * (lngTotalTime / 60)
             WriteToFile("<Calories>" & lngCalories & "</Calories>")
             WriteToFile("<AverageHeartRateBpm><Value>" & lngAvgBPM & "</Value></AverageHeartRateBpm>")
             WriteToFile("<MaximumHeartRateBpm><Value>" & lngMaxBPM & "</Value></MaximumHeartRateBpm>")
@@ -351,7 +351,7 @@ Public Class frmMain
                                             (0.074 * CInt(txtAge.Text))) / 4.184))
                 End If
 
-                lngCalories = dblCaloriesPerMinute * (intTotalTime / 60)
+                lngCalories = dblCaloriesPerMinute * (lngTotalTime / 60)
                 WriteToFile("<Calories>" & lngCalories & "</Calories>")
                 WriteToFile("<AverageHeartRateBpm><Value>" & lngAvgBPM & "</Value></AverageHeartRateBpm>")
                 WriteToFile("<MaximumHeartRateBpm><Value>" & lngMaxBPM & "</Value></MaximumHeartRateBpm>")
