@@ -187,7 +187,7 @@ Public Class frmMain
             If .ShowDialog = DialogResult.OK Then
                 m_strTCXOutputFileName = .FileName
 
-                txtFileOutput.Text = .FileName.ToString
+                txtFileOutput.Text = .FileName
             End If
         End With
     End Sub
@@ -247,7 +247,7 @@ Public Class frmMain
         ' dropped.
         lngTotalTime = DateDiff(DateInterval.Second, dateStartTime, dateEndTime)
 
-        WriteToFile("<TotalTimeSeconds>" & lngTotalTime.ToString & "</TotalTimeSeconds>")
+        WriteToFile("<TotalTimeSeconds>" & lngTotalTime & "</TotalTimeSeconds>")
 
         ' DistanceMeters is cumulative, so lap distance is last minus first, for example 3400.5 -
         ' 1200.0 = 2200.5.
@@ -439,8 +439,8 @@ Public Class frmMain
             End If
         Catch ex As Exception
             ' Errors are reported, but the caller goes on to load and write this lap anyway.
-            WriteToLog("Error processing file " & fiFileName.FullName & vbCrLf & (ex.Message.ToString))
-            MessageBox.Show("Check Log -> Error processing file " & fiFileName.FullName & vbCrLf & (ex.Message.ToString))
+            WriteToLog("Error processing file " & fiFileName.FullName & vbCrLf & ex.Message)
+            MessageBox.Show("Check Log -> Error processing file " & fiFileName.FullName & vbCrLf & ex.Message)
         End Try
 
 
@@ -469,11 +469,9 @@ Public Class frmMain
     Private Sub ValidationEventHandler(ByVal sender As Object, ByVal e As System.Xml.Schema.ValidationEventArgs)
         Select Case e.Severity
             Case System.Xml.Schema.XmlSeverityType.Error
-                WriteToLog("Error: " & e.Message.ToString)
-                Exit Select
+                WriteToLog("Error: " & e.Message)
             Case System.Xml.Schema.XmlSeverityType.Warning
-                WriteToLog("Error: " & e.Message.ToString)
-                Exit Select
+                WriteToLog("Error: " & e.Message)
         End Select
     End Sub
 
