@@ -164,8 +164,7 @@ Public Class frmMain
         doc.Load(m_strTCXOutputFileName)
         doc.Schemas.Add("http://www.garmin.com/xmlschemas/TrainingCenterDatabase/v2", _
             "http://www.garmin.com/xmlschemas/TrainingCenterDatabasev2.xsd")
-        Dim eventHandler As System.Xml.Schema.ValidationEventHandler = New System.Xml.Schema.ValidationEventHandler(AddressOf ValidationEventHandler)
-        doc.Validate(eventHandler)
+        doc.Validate(AddressOf ValidationEventHandler)
 
         ' This message appears whether or not validation found problems. The problems are only in
         ' the log file.
@@ -461,8 +460,7 @@ Public Class frmMain
         doc.Load(m_strTCXOutputFileName)
         doc.Schemas.Add("http://www.garmin.com/xmlschemas/TrainingCenterDatabase/v2", _
             "http://www.garmin.com/xmlschemas/TrainingCenterDatabasev2.xsd")
-        Dim eventHandler As System.Xml.Schema.ValidationEventHandler = New System.Xml.Schema.ValidationEventHandler(AddressOf ValidationEventHandler)
-        doc.Validate(eventHandler)
+        doc.Validate(AddressOf ValidationEventHandler)
 
     End Sub
 
